@@ -13,7 +13,7 @@ Public Class ConfigMail
 
     Private Sub ConfigMail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        txtMailServer.Text = GetSetting("MixDiary", "Mail", "Mailserver", 0)
+        txtMailServer.Text = GetSetting("MixDiary", "Mail", "MailServer", 0)
         txtMailAddress.Text = GetSetting("MixDiary", "Mail", "MailAddress", 0)
         txtMailPort.Text = GetSetting("MixDiary", "Mail", "MailPort", 0)
         txtServerAccount.Text = GetSetting("MixDiary", "Mail", "ServerAccount", 0)
