@@ -34,7 +34,7 @@ Public Class frmMain
             sc.Host = MailServer
             sc.Port = MailPort
             sc.Credentials = New NetworkCredential(ServerAccount, ServerPassword)
-            sc.EnableSsl = False
+            sc.EnableSsl = True
             sc.Timeout = 100000
 
             'メール送信

@@ -1,6 +1,7 @@
 Imports System.Text.RegularExpressions
 
-' Needs stubs/smtp-server running with its defaults: port 2525, Maildir /tmp/mixdiary-mail.
+' Needs stubs/smtp-server running with its defaults: port 2525, Maildir /tmp/mixdiary-mail, account
+' "account" with password "secret". It takes mail and the login only after STARTTLS.
 Public Class MailTests
     Private Const Maildir As String = "/tmp/mixdiary-mail/new"
 
@@ -68,7 +69,7 @@ Public Class MailTests
     Public Sub SendDeliversTheDiaryAsIso2022Jp()
         UI.Run(Sub()
                    Dim main = UI.OpenMain()
-                   SaveMailSettings(main, "127.0.0.1", "2525")
+                   SaveMailSettings(main, "localhost", "2525")
                    Dim before = Received()
                    Assert.Equal("日記の作成", Send(main, "今日の日記", "晴れ。" & vbCrLf & "散歩した。"))
                    Assert.Equal("", main.txtSubject.Text)
