@@ -1,7 +1,7 @@
 Public Class BossConfig
 
 Private Sub cmdShowDialog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowDialog.Click
-    Dim myDlg As OpenFileDialog = New OpenFileDialog()
+    Using myDlg As OpenFileDialog = New OpenFileDialog()
     With myDlg
         .InitialDirectory = "c:\"
         .Filter = "画像ファイル (*.jpg,*.bmp,*.png,*.gif)|*.jpg;*.bmp;*.png;*.gif|All files (*.*)|*.*"
@@ -12,6 +12,7 @@ Private Sub cmdShowDialog_Click(ByVal sender As System.Object, ByVal e As System
             txtImagePath.Text = myDlg.FileName
         End If
     End With
+    End Using
 End Sub
 
 Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
