@@ -5,7 +5,7 @@ Private Sub Boss_Click(ByVal sender As Object, ByVal e As System.EventArgs) Hand
 End Sub
 
 Private Sub Boss_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-    pcbBoss.ImageLocation = GetSetting("MixDiary", "Image", "BossImage", 0)
+    pcbBoss.ImageLocation = GetSetting("MixDiary", "Image", "BossImage", "")
 End Sub
 
 ''' <summary>

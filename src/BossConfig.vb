@@ -23,7 +23,7 @@ Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.Event
 End Sub
 
 Private Sub BossConfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-    txtImagePath.Text = GetSetting("MixDiary", "Image", "BossImage", 0)
+    txtImagePath.Text = GetSetting("MixDiary", "Image", "BossImage", "")
 End Sub
 
 Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -13,12 +13,12 @@ Public Class ConfigMail
 
     Private Sub ConfigMail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        txtMailServer.Text = GetSetting("MixDiary", "Mail", "MailServer", 0)
-        txtMailAddress.Text = GetSetting("MixDiary", "Mail", "MailAddress", 0)
-        txtMailPort.Text = GetSetting("MixDiary", "Mail", "MailPort", 0)
-        txtServerAccount.Text = GetSetting("MixDiary", "Mail", "ServerAccount", 0)
-        txtServerPassword.Text = GetSetting("MixDiary", "Mail", "ServerPassword", 0)
-        txtMixiAddress.Text = GetSetting("MixDiary", "Mail", "MixiAddress", 0)
+        txtMailServer.Text = GetSetting("MixDiary", "Mail", "MailServer", "")
+        txtMailAddress.Text = GetSetting("MixDiary", "Mail", "MailAddress", "")
+        txtMailPort.Text = GetSetting("MixDiary", "Mail", "MailPort", "")
+        txtServerAccount.Text = GetSetting("MixDiary", "Mail", "ServerAccount", "")
+        txtServerPassword.Text = GetSetting("MixDiary", "Mail", "ServerPassword", "")
+        txtMixiAddress.Text = GetSetting("MixDiary", "Mail", "MixiAddress", "")
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
