@@ -27,7 +27,7 @@ Partial Class frmMain
         Me.txtBody = New System.Windows.Forms.TextBox
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.終了QToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.設定SToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.メール環境MToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BOSSToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.バージョン情報ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -79,7 +79,7 @@ Partial Class frmMain
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.終了QToolStripMenuItem, Me.ToolStripMenuItem, Me.バージョン情報ToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.終了QToolStripMenuItem, Me.設定SToolStripMenuItem, Me.バージョン情報ToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(502, 24)
@@ -92,12 +92,12 @@ Partial Class frmMain
         Me.終了QToolStripMenuItem.Size = New System.Drawing.Size(57, 20)
         Me.終了QToolStripMenuItem.Text = "終了(&Q)"
         '
-        'ToolStripMenuItem
+        '設定SToolStripMenuItem
         '
-        Me.ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.メール環境MToolStripMenuItem, Me.BOSSToolStripMenuItem})
-        Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
-        Me.ToolStripMenuItem.Text = "設定(&S)"
+        Me.設定SToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.メール環境MToolStripMenuItem, Me.BOSSToolStripMenuItem})
+        Me.設定SToolStripMenuItem.Name = "設定SToolStripMenuItem"
+        Me.設定SToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
+        Me.設定SToolStripMenuItem.Text = "設定(&S)"
         '
         'メール環境MToolStripMenuItem
         '
@@ -147,7 +147,7 @@ Partial Class frmMain
     Friend WithEvents lblBody As System.Windows.Forms.Label
     Friend WithEvents txtBody As System.Windows.Forms.TextBox
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 設定SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents メール環境MToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BOSSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 終了QToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
