@@ -11,7 +11,7 @@ End Sub
 ''' <summary>
 ''' Clicks on the picture never reach Boss_Click, so they must close the form here too.
 ''' </summary>
-Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pcbBoss.Click
+Private Sub pcbBoss_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pcbBoss.Click
     Me.Close()
 End Sub
 
